@@ -1,0 +1,56 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives frmMain as a user does on the test's thread, and answers the modal boxes it opens.
+''' </summary>
+Friend Module Driver
+
+    ''' <summary>Creates and shows the window; its Load event loads the English list.</summary>
+    Function Open() As frmMain
+        Dim f As New frmMain()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Raises a protected mouse event of a control, as a click on it does.</summary>
+    Sub Raise(ctl As Control, name As String, Optional args As EventArgs = Nothing)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {If(args, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs action while a timer answers each modal box it opens by pressing the next button in
+    ''' buttons (the first button once they run out). Returns each box as "caption: text".
+    ''' </summary>
+    Function Boxes(action As Action, ParamArray buttons() As String) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim pressed As New List(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick,
+            Sub()
+                pressed.RemoveAll(Function(x) Not x.Visible)
+                Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not pressed.Contains(x))
+                If box Is Nothing Then Return
+                Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                seen.Add(box.Text & ": " & If(text Is Nothing, "", text.GetValue(box)))
+                Dim all = Controls(box).OfType(Of Button).ToList()
+                Dim n = seen.Count - 1
+                Dim btn = If(n < buttons.Length, all.First(Function(b) b.Text = buttons(n)), all.First())
+                pressed.Add(box)
+                btn.PerformClick()
+            End Sub
+        t.Start()
+        Try
+            action()
+            Application.DoEvents()
+        Finally
+            t.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Private Function Controls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Controls(k)))
+    End Function
+
+End Module
