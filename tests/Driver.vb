@@ -5,6 +5,9 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Driver
 
+    ''' <summary>What Boxes types over the name FAQ.txt in the open dialog.</summary>
+    Friend FilePath As String
+
     ''' <summary>Creates and shows the window; its Load event loads the English list.</summary>
     Function Open() As frmMain
         Dim f As New frmMain()
@@ -20,7 +23,7 @@ Friend Module Driver
 
     ''' <summary>
     ''' Runs action while a timer answers each modal box it opens by pressing the next button in
-    ''' buttons (the first button once they run out). Returns each box as "caption: text".
+    ''' buttons (Cancel, or else the first button, once they run out). Returns each box as "caption: text".
     ''' </summary>
     Function Boxes(action As Action, ParamArray buttons() As String) As List(Of String)
         Dim seen As New List(Of String)
@@ -33,9 +36,12 @@ Friend Module Driver
                 If box Is Nothing Then Return
                 Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 seen.Add(box.Text & ": " & If(text Is Nothing, "", text.GetValue(box)))
+                For Each name In Controls(box).OfType(Of ComboBox).Where(Function(x) x.Text = "FAQ.txt")
+                    name.Text = FilePath
+                Next
                 Dim all = Controls(box).OfType(Of Button).ToList()
                 Dim n = seen.Count - 1
-                Dim btn = If(n < buttons.Length, all.First(Function(b) b.Text = buttons(n)), all.First())
+                Dim btn = If(n < buttons.Length, all.First(Function(b) b.Text = buttons(n)), If(all.FirstOrDefault(Function(b) b.Text = "Cancel"), all.First()))
                 pressed.Add(box)
                 btn.PerformClick()
             End Sub

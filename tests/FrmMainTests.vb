@@ -73,13 +73,14 @@ Public Class FrmMainTests
         End Using
     End Sub
 
-    ''' <summary>The open dialog shows the working folder with FAQ.txt filled in; this writes that file.</summary>
+    ''' <summary>Writes a temporary FAQ.txt and opens it through File's open dialog.</summary>
     Private Function OpenUserFile(f As frmMain, content As String, ParamArray buttons() As String) As List(Of String)
-        File.WriteAllText("FAQ.txt", content)
+        Driver.FilePath = Path.Combine(Path.GetTempPath(), "FAQ.txt")
+        File.WriteAllText(Driver.FilePath, content)
         Try
             Return Driver.Boxes(Sub() f.MenuItem2.PerformClick(), buttons)
         Finally
-            File.Delete("FAQ.txt")
+            File.Delete(Driver.FilePath)
         End Try
     End Function
 
@@ -87,7 +88,7 @@ Public Class FrmMainTests
     Public Sub OpenUserFile_ReplacesListUpToFirstBlankLine()
         Using f = Driver.Open()
             Dim boxes = OpenUserFile(f, "cat|a pet" & vbCrLf & "dog|a pet too" & vbCrLf & "fox|wild" & vbCrLf & vbCrLf & "owl|a bird", "Open", "OK")
-            Dim name = Path.GetPathRoot(Path.GetFullPath("FAQ.txt")) & "...FAQ"
+            Dim name = Path.GetPathRoot(Driver.FilePath) & "...FAQ"
             Assert.Equal({"Open: ", "Load File: Data file loading:- " & vbCrLf & name}, boxes)
             Assert.Equal({"cat", "dog", "fox"}, f.ListBox1.Items.Cast(Of String))
             Assert.Equal({"a pet", "a pet too", "wild"}, f.ListBox2.Items.Cast(Of String))
