@@ -16,9 +16,9 @@ Friend Module Driver
         Return f
     End Function
 
-    ''' <summary>Raises a protected mouse event of a control, as a click on it does.</summary>
-    Sub Raise(ctl As Control, name As String, Optional args As EventArgs = Nothing)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {If(args, EventArgs.Empty)})
+    ''' <summary>Raises a control's Click event, as a click on it does.</summary>
+    Sub Click(ctl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
     ''' <summary>

@@ -7,8 +7,8 @@ Public Class FrmMainTests
 
     <Fact>
     Public Sub Start_LoadsEnglishListCentredAndAnimatesLookUp()
-        Dim f As New frmMain()
-        Using f
+        Using f As New frmMain()
+            ' The placeholder frames are all blank: two colours tell ImageList2's slots apart.
             f.ImageList2.Images.Clear()
             For Each c In {Color.Red, Color.Blue}
                 Dim b As New Bitmap(28, 15)
@@ -135,9 +135,9 @@ Public Class FrmMainTests
     <Fact>
     Public Sub FontIcon_TogglesBetweenLargeAndSmallFonts()
         Using f = Driver.Open()
-            Driver.Raise(f.PictureBoxFont, "OnClick")
+            Driver.Click(f.PictureBoxFont)
             Assert.Equal({11.0F, 9.0F, 9.0F}, {f.TextBox1.Font.Size, f.txtSelectedItem.Font.Size, f.ListBox1.Font.Size})
-            Driver.Raise(f.PictureBoxFont, "OnClick")
+            Driver.Click(f.PictureBoxFont)
             Assert.Equal({9.0F, 8.25F, 8.25F}, {f.TextBox1.Font.Size, f.txtSelectedItem.Font.Size, f.ListBox1.Font.Size})
         End Using
     End Sub
@@ -149,7 +149,7 @@ Public Class FrmMainTests
             Assert.True(f.PanelReadMe.Visible)
             Assert.Equal(New Point(5, 5), f.PanelReadMe.Location)
             Assert.Contains("(2) Word list and Word description must be separated by a '|'.", f.lblReadMe.Text)
-            Driver.Raise(f.PictureBoxClose, "OnClick")
+            Driver.Click(f.PictureBoxClose)
             Assert.False(f.PanelReadMe.Visible)
         End Using
     End Sub
