@@ -31,6 +31,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub OpenFile()
         Dim i As Integer
+        Dim oRd As StreamReader = Nothing
         Try
             Me.OpenFD.InitialDirectory = "C:\"
             Me.OpenFD.Filter = "Text Files|*.txt"
@@ -65,7 +66,6 @@ Public Class frmMain
                 ' list below raises, which lands in the Catch.
                 ReDim theSet(0)
                 ReDim theZet(0)
-                Dim oRd As StreamReader
                 Dim line As String
                 oRd = File.OpenText(vFileName)
                 line = oRd.ReadLine()
@@ -107,6 +107,7 @@ Public Class frmMain
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
+            If oRd Is Nothing = False Then oRd.Close()
             Cursor.Current = Cursors.Default
             MsgBox("program encountered problem .....likely due to incompatible data file format......" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation, "Unexpected Error")
             txtLookUp.Text = ""

@@ -80,6 +80,8 @@ Public Class FrmMainTests
         Try
             Return Driver.Boxes(Sub() f.MenuItem2.PerformClick(), buttons)
         Finally
+            ' Raises while the program still holds the file open.
+            File.Open(Driver.FilePath, FileMode.Open, FileAccess.Write, FileShare.None).Dispose()
             File.Delete(Driver.FilePath)
         End Try
     End Function
