@@ -60,12 +60,12 @@ Public Class frmMain
                 txtSelectedItem.Text = ""
                 lblStatus.Text = ""
                 Cursor.Current = Cursors.WaitCursor
-                Dim theSet() As String
-                Dim theZet() As String
+                Dim theEntries() As String
+                Dim theDescriptions() As String
                 ' If the first line is already empty, slot 0 stays Nothing and adding it to the
                 ' list below raises, which lands in the Catch.
-                ReDim theSet(0)
-                ReDim theZet(0)
+                ReDim theEntries(0)
+                ReDim theDescriptions(0)
                 Dim line As String
                 oRd = File.OpenText(vFileName)
                 line = oRd.ReadLine()
@@ -78,24 +78,24 @@ Public Class frmMain
                     ' description. Text after a second "|" is dropped. A line with no "|" makes
                     ' a(1) raise, and the Catch reports it.
                     a = Split(line, "|")
-                    theSet(UBound(theSet)) = a(0)
-                    theZet(UBound(theZet)) = a(1)
+                    theEntries(UBound(theEntries)) = a(0)
+                    theDescriptions(UBound(theDescriptions)) = a(1)
                     line = oRd.ReadLine()
                     ' The arrays grow by one only when another line follows, so their length
                     ' equals the number of lines read: 3 lines give an upper bound of 2.
                     If line <> "" Then
                         ' ReDim Preserve to the old Length raises the upper bound by one and keeps
                         ' the earlier entries.
-                        ReDim Preserve theSet(theSet.Length)
-                        ReDim Preserve theZet(theZet.Length)
+                        ReDim Preserve theEntries(theEntries.Length)
+                        ReDim Preserve theDescriptions(theDescriptions.Length)
                     End If
                 End While
                 oRd.Close()
                 ' ListBox2 is kept parallel to ListBox1 by index; ListBox1_SelectedIndexChanged
                 ' relies on the same index meaning the same entry in both.
-                For i = 0 To UBound(theSet)
-                    ListBox1.Items.Add(theSet(i))
-                    ListBox2.Items.Add(theZet(i))
+                For i = 0 To UBound(theEntries)
+                    ListBox1.Items.Add(theEntries(i))
+                    ListBox2.Items.Add(theDescriptions(i))
                 Next
                 lblStatus.Text = System.IO.Path.GetPathRoot(vFileName) & "..." & System.IO.Path.GetFileNameWithoutExtension(vFileName)
                 ' After the loop i is one past the upper bound, so i - 1 selects the last entry:
@@ -187,24 +187,24 @@ Public Class frmMain
             ' "down" tells ListBox1_SelectedIndexChanged to keep the list expanded and leave the
             ' description alone while the selections below scroll it.
             lblListBoxUpDown.Text = "down"
-            Dim vLookUp, sKeep As String
+            Dim vLookUp, sEntry As String
             Dim lngMatches, sLen As Integer
             vLookUp = txtLookUp.Text
             lngMatches = 0
             Dim cc As Integer
             For cc = 0 To ListBox1.Items.Count - 1
-                sKeep = CType(ListBox1.Items(cc), String)
+                sEntry = CType(ListBox1.Items(cc), String)
                 ' An entry shorter than the lookup cannot start with it, and Substring would raise
                 ' on it.
-                If vLookUp.Length > (0 + sKeep.Length) Then
+                If vLookUp.Length > (0 + sEntry.Length) Then
                     Continue For
                 End If
 
                 ' Cutting the entry to the lookup's length and comparing upper-cased makes this a
                 ' case-insensitive prefix test: "aff" matches "Affect" but not "Baffle". An empty
                 ' lookup matches the first entry.
-                sKeep = sKeep.Substring(0, vLookUp.Length)
-                If sKeep.ToUpper.IndexOf(vLookUp.ToUpper) >= 0 Then
+                sEntry = sEntry.Substring(0, vLookUp.Length)
+                If sEntry.ToUpper.IndexOf(vLookUp.ToUpper) >= 0 Then
                     'found at least 1 match
                     sLen = Len(txtLookUp.Text)
                     txtLookUp.SelectionStart = sLen
@@ -354,19 +354,19 @@ Public Class frmMain
         lblStatus.Text = ""
         Cursor.Current = Cursors.WaitCursor
         Try
-            Dim ns As Assembly
-            ns = System.Reflection.Assembly.GetExecutingAssembly()
-            Dim myBundle As String
-            myBundle = ns.GetName.Name.ToString
+            Dim thisAssembly As Assembly
+            thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
+            Dim assemblyName As String
+            assemblyName = thisAssembly.GetName.Name.ToString
 
             Dim iStream As IO.Stream
-            iStream = ns.GetManifestResourceStream(myBundle & ".MyIrregularVerb.txt")
+            iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyIrregularVerb.txt")
             If iStream Is Nothing = False Then
                 'read data
-                Dim theSet() As String
-                Dim theZet() As String
-                ReDim theSet(0)
-                ReDim theZet(0)
+                Dim theEntries() As String
+                Dim theDescriptions() As String
+                ReDim theEntries(0)
+                ReDim theDescriptions(0)
                 Dim oRd As StreamReader
                 Dim line As String
                 oRd = New StreamReader(iStream)
@@ -374,19 +374,19 @@ Public Class frmMain
                 While line <> ""
                     Dim a() As String
                     a = Split(line, "|")
-                    theSet(UBound(theSet)) = a(0)
-                    theZet(UBound(theZet)) = a(1)
+                    theEntries(UBound(theEntries)) = a(0)
+                    theDescriptions(UBound(theDescriptions)) = a(1)
                     line = oRd.ReadLine()
                     If line <> "" Then
-                        ReDim Preserve theSet(theSet.Length)
-                        ReDim Preserve theZet(theZet.Length)
+                        ReDim Preserve theEntries(theEntries.Length)
+                        ReDim Preserve theDescriptions(theDescriptions.Length)
                     End If
                 End While
                 oRd.Close()
                 Dim i As Integer
-                For i = 0 To UBound(theSet)
-                    ListBox1.Items.Add(theSet(i))
-                    ListBox2.Items.Add(theZet(i))
+                For i = 0 To UBound(theEntries)
+                    ListBox1.Items.Add(theEntries(i))
+                    ListBox2.Items.Add(theDescriptions(i))
                 Next
                 lblStatus.Text = "MyIrregularVerbFAQ"
                 ListBox1.SelectedIndex = i - 1
@@ -419,18 +419,18 @@ Public Class frmMain
         lblStatus.Text = ""
         Cursor.Current = Cursors.WaitCursor
         Try
-            Dim ns As Assembly
-            ns = System.Reflection.Assembly.GetExecutingAssembly()
-            Dim myBundle As String
-            myBundle = ns.GetName.Name.ToString
+            Dim thisAssembly As Assembly
+            thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
+            Dim assemblyName As String
+            assemblyName = thisAssembly.GetName.Name.ToString
             Dim iStream As IO.Stream
-            iStream = ns.GetManifestResourceStream(myBundle & ".MyPrepFAQ.txt")
+            iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyPrepFAQ.txt")
             If iStream Is Nothing = False Then
                 'read data
-                Dim theSet() As String
-                Dim theZet() As String
-                ReDim theSet(0)
-                ReDim theZet(0)
+                Dim theEntries() As String
+                Dim theDescriptions() As String
+                ReDim theEntries(0)
+                ReDim theDescriptions(0)
                 Dim oRd As StreamReader
                 Dim line As String
                 oRd = New StreamReader(iStream)
@@ -438,19 +438,19 @@ Public Class frmMain
                 While line <> ""
                     Dim a() As String
                     a = Split(line, "|")
-                    theSet(UBound(theSet)) = a(0)
-                    theZet(UBound(theZet)) = a(1)
+                    theEntries(UBound(theEntries)) = a(0)
+                    theDescriptions(UBound(theDescriptions)) = a(1)
                     line = oRd.ReadLine()
                     If line <> "" Then
-                        ReDim Preserve theSet(theSet.Length)
-                        ReDim Preserve theZet(theZet.Length)
+                        ReDim Preserve theEntries(theEntries.Length)
+                        ReDim Preserve theDescriptions(theDescriptions.Length)
                     End If
                 End While
                 oRd.Close()
                 Dim i As Integer
-                For i = 0 To UBound(theSet)
-                    ListBox1.Items.Add(theSet(i))
-                    ListBox2.Items.Add(theZet(i))
+                For i = 0 To UBound(theEntries)
+                    ListBox1.Items.Add(theEntries(i))
+                    ListBox2.Items.Add(theDescriptions(i))
                 Next
                 lblStatus.Text = "MyPrepositionFAQ"
                 ListBox1.SelectedIndex = i - 1
@@ -504,18 +504,18 @@ Public Class frmMain
         lblStatus.Text = ""
         Cursor.Current = Cursors.WaitCursor
         Try
-            Dim ns As Assembly
-            ns = System.Reflection.Assembly.GetExecutingAssembly()
-            Dim myBundle As String
-            myBundle = ns.GetName.Name.ToString
+            Dim thisAssembly As Assembly
+            thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
+            Dim assemblyName As String
+            assemblyName = thisAssembly.GetName.Name.ToString
             Dim iStream As IO.Stream
-            iStream = ns.GetManifestResourceStream(myBundle & ".MyIrregularNoun.txt")
+            iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyIrregularNoun.txt")
             If iStream Is Nothing = False Then
                 'read data
-                Dim theSet() As String
-                Dim theZet() As String
-                ReDim theSet(0)
-                ReDim theZet(0)
+                Dim theEntries() As String
+                Dim theDescriptions() As String
+                ReDim theEntries(0)
+                ReDim theDescriptions(0)
                 Dim oRd As StreamReader
                 Dim line As String
                 oRd = New StreamReader(iStream)
@@ -523,19 +523,19 @@ Public Class frmMain
                 While line <> ""
                     Dim a() As String
                     a = Split(line, "|")
-                    theSet(UBound(theSet)) = a(0)
-                    theZet(UBound(theZet)) = a(1)
+                    theEntries(UBound(theEntries)) = a(0)
+                    theDescriptions(UBound(theDescriptions)) = a(1)
                     line = oRd.ReadLine()
                     If line <> "" Then
-                        ReDim Preserve theSet(theSet.Length)
-                        ReDim Preserve theZet(theZet.Length)
+                        ReDim Preserve theEntries(theEntries.Length)
+                        ReDim Preserve theDescriptions(theDescriptions.Length)
                     End If
                 End While
                 oRd.Close()
                 Dim i As Integer
-                For i = 0 To UBound(theSet)
-                    ListBox1.Items.Add(theSet(i))
-                    ListBox2.Items.Add(theZet(i))
+                For i = 0 To UBound(theEntries)
+                    ListBox1.Items.Add(theEntries(i))
+                    ListBox2.Items.Add(theDescriptions(i))
                 Next
                 lblStatus.Text = "MyIrregularNounFAQ"
                 ListBox1.SelectedIndex = i - 1
@@ -595,18 +595,18 @@ Public Class frmMain
         lblStatus.Text = ""
         Cursor.Current = Cursors.WaitCursor
         Try
-            Dim ns As Assembly
-            ns = System.Reflection.Assembly.GetExecutingAssembly()
-            Dim myBundle As String
-            myBundle = ns.GetName.Name.ToString
+            Dim thisAssembly As Assembly
+            thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
+            Dim assemblyName As String
+            assemblyName = thisAssembly.GetName.Name.ToString
             Dim iStream As IO.Stream
-            iStream = ns.GetManifestResourceStream(myBundle & ".MyEnglishFAQ.txt")
+            iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyEnglishFAQ.txt")
             If iStream Is Nothing = False Then
                 'read data
-                Dim theSet() As String
-                Dim theZet() As String
-                ReDim theSet(0)
-                ReDim theZet(0)
+                Dim theEntries() As String
+                Dim theDescriptions() As String
+                ReDim theEntries(0)
+                ReDim theDescriptions(0)
                 Dim oRd As StreamReader
                 Dim line As String
                 oRd = New StreamReader(iStream)
@@ -614,19 +614,19 @@ Public Class frmMain
                 While line <> ""
                     Dim a() As String
                     a = Split(line, "|")
-                    theSet(UBound(theSet)) = a(0)
-                    theZet(UBound(theZet)) = a(1)
+                    theEntries(UBound(theEntries)) = a(0)
+                    theDescriptions(UBound(theDescriptions)) = a(1)
                     line = oRd.ReadLine()
                     If line <> "" Then
-                        ReDim Preserve theSet(theSet.Length)
-                        ReDim Preserve theZet(theZet.Length)
+                        ReDim Preserve theEntries(theEntries.Length)
+                        ReDim Preserve theDescriptions(theDescriptions.Length)
                     End If
                 End While
                 oRd.Close()
                 Dim i As Integer
-                For i = 0 To UBound(theSet)
-                    ListBox1.Items.Add(theSet(i))
-                    ListBox2.Items.Add(theZet(i))
+                For i = 0 To UBound(theEntries)
+                    ListBox1.Items.Add(theEntries(i))
+                    ListBox2.Items.Add(theDescriptions(i))
                 Next
                 lblStatus.Text = "MyEnglishFAQ"
                 ListBox1.SelectedIndex = i - 1
