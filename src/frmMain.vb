@@ -144,7 +144,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' On Windows CE the minimize box is turned off.
         If Environment.OSVersion.Platform = PlatformID.WinCE Then
             Me.MinimizeBox = False
