@@ -36,9 +36,7 @@ Public Class frmMain
             Me.OpenFD.InitialDirectory = "C:\"
             Me.OpenFD.Filter = "Text Files|*.txt"
             Me.OpenFD.FileName = "FAQ.txt"
-            ' i holds the dialog result here and is reused later as the loop counter.
-            i = Me.OpenFD.ShowDialog
-            If i = DialogResult.Cancel Then
+            If Me.OpenFD.ShowDialog = DialogResult.Cancel Then
                 MsgBox("Open File being CanCELLed", MsgBoxStyle.Exclamation, "open File")
             Else
                 ' The checks move to this item before the file is read and stay there if the read
@@ -103,7 +101,7 @@ Public Class frmMain
                 ' not the count, for GetMatchArray. Selecting raises SelectedIndexChanged, which
                 ' fills TextBox1 when lblListBoxUpDown reads "up".
                 ListBox1.SelectedIndex = i - 1
-                lblTotal.Text = CInt(ListBox1.SelectedIndex)
+                lblTotal.Text = ListBox1.SelectedIndex
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
@@ -196,7 +194,7 @@ Public Class frmMain
                 sEntry = CType(ListBox1.Items(cc), String)
                 ' An entry shorter than the lookup cannot start with it, and Substring would raise
                 ' on it.
-                If vLookUp.Length > (0 + sEntry.Length) Then
+                If vLookUp.Length > sEntry.Length Then
                     Continue For
                 End If
 
@@ -266,7 +264,7 @@ Public Class frmMain
                 Exit Sub
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "Unexpected Error")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Unexpected Error")
         End Try
     End Sub
 
@@ -283,7 +281,7 @@ Public Class frmMain
         pixHand.Top = txtSelectedItem.Top
         TextBox1.Visible = True
         TextBox1.Left = ListBox1.Left
-        TextBox1.Top = txtSelectedItem.Bottom + 0
+        TextBox1.Top = txtSelectedItem.Bottom
         TextBox1.Width = ListBox1.Width
     End Sub
 
@@ -357,7 +355,7 @@ Public Class frmMain
             Dim thisAssembly As Assembly
             thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
             Dim assemblyName As String
-            assemblyName = thisAssembly.GetName.Name.ToString
+            assemblyName = thisAssembly.GetName.Name
 
             Dim iStream As IO.Stream
             iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyIrregularVerb.txt")
@@ -390,7 +388,7 @@ Public Class frmMain
                 Next
                 lblStatus.Text = "MyIrregularVerbFAQ"
                 ListBox1.SelectedIndex = i - 1
-                lblTotal.Text = CInt(ListBox1.SelectedIndex)
+                lblTotal.Text = ListBox1.SelectedIndex
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
@@ -422,7 +420,7 @@ Public Class frmMain
             Dim thisAssembly As Assembly
             thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
             Dim assemblyName As String
-            assemblyName = thisAssembly.GetName.Name.ToString
+            assemblyName = thisAssembly.GetName.Name
             Dim iStream As IO.Stream
             iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyPrepFAQ.txt")
             If iStream Is Nothing = False Then
@@ -454,7 +452,7 @@ Public Class frmMain
                 Next
                 lblStatus.Text = "MyPrepositionFAQ"
                 ListBox1.SelectedIndex = i - 1
-                lblTotal.Text = CInt(ListBox1.SelectedIndex)
+                lblTotal.Text = ListBox1.SelectedIndex
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
@@ -507,7 +505,7 @@ Public Class frmMain
             Dim thisAssembly As Assembly
             thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
             Dim assemblyName As String
-            assemblyName = thisAssembly.GetName.Name.ToString
+            assemblyName = thisAssembly.GetName.Name
             Dim iStream As IO.Stream
             iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyIrregularNoun.txt")
             If iStream Is Nothing = False Then
@@ -539,7 +537,7 @@ Public Class frmMain
                 Next
                 lblStatus.Text = "MyIrregularNounFAQ"
                 ListBox1.SelectedIndex = i - 1
-                lblTotal.Text = CInt(ListBox1.SelectedIndex)
+                lblTotal.Text = ListBox1.SelectedIndex
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
@@ -598,7 +596,7 @@ Public Class frmMain
             Dim thisAssembly As Assembly
             thisAssembly = System.Reflection.Assembly.GetExecutingAssembly()
             Dim assemblyName As String
-            assemblyName = thisAssembly.GetName.Name.ToString
+            assemblyName = thisAssembly.GetName.Name
             Dim iStream As IO.Stream
             iStream = thisAssembly.GetManifestResourceStream(assemblyName & ".MyEnglishFAQ.txt")
             If iStream Is Nothing = False Then
@@ -630,7 +628,7 @@ Public Class frmMain
                 Next
                 lblStatus.Text = "MyEnglishFAQ"
                 ListBox1.SelectedIndex = i - 1
-                lblTotal.Text = CInt(ListBox1.SelectedIndex)
+                lblTotal.Text = ListBox1.SelectedIndex
                 Cursor.Current = Cursors.Default
             End If
         Catch ex As Exception
@@ -699,7 +697,7 @@ Public Class frmMain
         newStr = newStr & vbCrLf & "___________________________"
         newStr = newStr & vbCrLf & "Build by SolsaRen."
         newStr = newStr & vbCrLf & "version history: 2007, 2011."
-        lblReadMe.Text = CType(newStr, String)
+        lblReadMe.Text = newStr
     End Sub
 
     Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
